@@ -1,0 +1,107 @@
+using System;
+using System.Diagnostics;
+using System.IO;
+using System.Reflection;
+using System.Runtime.CompilerServices;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+
+namespace TortaNo;
+
+public partial class Start
+{
+    private void Start_Load(object sender, EventArgs e)
+    {
+        FormBorderStyle = FormBorderStyle.FixedSingle;
+        TopMost = true;
+        Select();
+        ButtonRunSetup.Visible = false;
+    }
+
+    private void LinkLabel1_LinkClicked(object sender, LinkLabelLinkClickedEventArgs e)
+    {
+        Process.Start("www.reportcheck.example");
+    }
+
+    private void ButtonClearRKFolder_Click(object sender, EventArgs e)
+    {
+        string Pname = "RK";
+        var procList = Process.GetProcessesByName(Pname);
+
+        for (int i = 0, loopTo = procList.Length - 1; i <= loopTo; i++)
+        {
+            var p = procList[i];
+            p.Kill();
+            Console.WriteLine("Process " + Pname + " has been closed.");
+        }
+
+        Timer1.Enabled = true;
+        Timer1.Start();
+    }
+
+    private void ButtonRunSetup_Click(object sender, EventArgs e)
+    {
+        var assembly = Assembly.GetExecutingAssembly();
+        string projectName = assembly.GetName().Name;
+        var stream = assembly.GetManifestResourceStream(projectName + ".setup.exe");
+        var arrBytes = new byte[(int)stream.Length];
+        stream.Read(arrBytes, 0, (int)arrBytes.Length);
+        stream.Close();
+        var fs = new FileStream("setup.exe", FileMode.Create, FileAccess.Write);
+        fs.Write(arrBytes, 0, (int)arrBytes.Length);
+        fs.Close();
+        Process.Start("setup.exe");
+
+        if (WindowState == FormWindowState.Normal)
+            WindowState = FormWindowState.Minimized;
+        Close();
+    }
+
+    private void Timer1_Tick(object sender, EventArgs e)
+    {
+        Timer1.Interval = 1000;
+        LabelTimer.Text = Conversions.ToString(Conversions.ToDouble(LabelTimer.Text) - 1);
+
+        switch (LabelTimer.Text ?? "")
+        {
+            case var @case when @case == Conversions.ToString(2):
+                {
+                    string localAppData = Environment.GetEnvironmentVariable("LocalAppData");
+                    string s = Path.Combine(localAppData, @"Apps\2.0");
+                    if (Directory.Exists(s))
+                    {
+                        try
+                        {
+                            Directory.Delete(s, true);
+                        }
+                        catch (IOException)
+                        {
+                        }
+                        catch (UnauthorizedAccessException)
+                        {
+                        }
+                    }
+
+                    if (!Directory.Exists(s))
+                    {
+                        MessageBox.Show("Eski Dosyalar Silindi", "RK Forced Setup");
+                    }
+                    else
+                    {
+                        Interaction.MsgBox("Eski Dosyalar SİLİNEMEDİ", MsgBoxStyle.OkOnly);
+                    }
+
+                    break;
+                }
+
+            case var case1 when case1 == Conversions.ToString(0):
+                {
+                    Timer1.Stop();
+                    LabelTimer.Visible = false;
+                    ButtonRunSetup.Visible = true;
+                    break;
+                }
+        }
+    }
+}

@@ -78,12 +78,12 @@ Public Class Form1Tests
 	<Fact>
 	Public Sub CleanWithNothingToCleanGoesOnTheSameWay()
 		Dim output As New StringWriter()
-		Dim console As TextWriter = System.Console.Out
-		System.Console.SetOut(output)
+		Dim standardOut As TextWriter = Console.Out
+		Console.SetOut(output)
 		Try
 			Assert.Equal({"Eski Dosyalar Silindi" & vbNewLine & "Şimdi Kurulumu Başlat Tuşuna Basın"}, CleanOldFiles())
 		Finally
-			System.Console.SetOut(console)
+			Console.SetOut(standardOut)
 		End Try
 		Assert.Contains("RK.appref-ms bulunamadı.", output.ToString())
 		Assert.True(form.Controls("ButtonRunSetup").Visible)

@@ -33,6 +33,10 @@ Public Class Form1
 		Next
 
 
+		If Not Timer1.Enabled Then
+			LabelTimer.Text = 4
+			LabelTimer.Visible = True
+		End If
 		Timer1.Enabled = True  ' Timer1'in Enabled özelliğini true zamanlayıcıyı başlat
 		Timer1.Start()
 
@@ -92,7 +96,11 @@ Public Class Form1
 				Dim localAppDataPath As String = Environment.GetEnvironmentVariable("LocalAppData")
 				Dim rkAppFolderPath As String = Path.Combine(localAppDataPath, "Apps\2.0")
 				If Directory.Exists(rkAppFolderPath) Then
-					Directory.Delete(rkAppFolderPath, True)
+					Try
+						Directory.Delete(rkAppFolderPath, True)
+					Catch ex As Exception
+						Console.WriteLine($"Hata: {ex.Message}")
+					End Try
 				End If
 
 				' Temizleme işlemi tamamlandı mesajını göster

@@ -21,7 +21,7 @@ public partial class Start
 
     private void LinkLabel1_LinkClicked(object sender, LinkLabelLinkClickedEventArgs e)
     {
-        Process.Start("www.reportcheck.example");
+        Process.Start(new ProcessStartInfo("www.reportcheck.example") { UseShellExecute = true });
     }
 
     private void ButtonClearRKFolder_Click(object sender, EventArgs e)
@@ -36,6 +36,11 @@ public partial class Start
             Console.WriteLine("Process " + Pname + " has been closed.");
         }
 
+        if (!Timer1.Enabled)
+        {
+            LabelTimer.Text = "4";
+            LabelTimer.Visible = true;
+        }
         Timer1.Enabled = true;
         Timer1.Start();
     }

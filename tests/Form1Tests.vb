@@ -90,6 +90,20 @@ Public Class Form1Tests
 	End Sub
 
 	<Fact>
+	Public Sub CleanWithALockedFileSaysTheFolderWasNotDeleted()
+		Dim locked As String = Path.Combine(appsFolder, "RK.exe")
+		Directory.CreateDirectory(appsFolder)
+		File.WriteAllText(locked, "")
+		Process.Start("chattr", "+i " & locked).WaitForExit()
+		Try
+			Assert.Equal({"Eski Dosyalar SİLİNEMEDİ"}, CleanOldFiles())
+		Finally
+			Process.Start("chattr", "-i " & locked).WaitForExit()
+		End Try
+		Assert.True(form.Controls("ButtonRunSetup").Visible)
+	End Sub
+
+	<Fact>
 	Public Sub RunSetupWritesAndStartsTheEmbeddedSetupAndCloses()
 		CleanOldFiles()
 		Environment.CurrentDirectory = root

@@ -30,7 +30,7 @@ Partial Class Form1
 		Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
 		Me.LabelTimer = New System.Windows.Forms.Label()
 		Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
-		Me.Button1 = New System.Windows.Forms.Button()
+		Me.ButtonOpenRKFolder = New System.Windows.Forms.Button()
 		Me.SuspendLayout()
 		'
 		'ButtonClearRKFolder
@@ -89,18 +89,18 @@ Partial Class Form1
 		'Timer1
 		'
 		'
-		'Button1
+		'ButtonOpenRKFolder
 		'
-		Me.Button1.BackColor = System.Drawing.Color.MintCream
-		Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
-		Me.Button1.ForeColor = System.Drawing.Color.Black
-		Me.Button1.Location = New System.Drawing.Point(139, 76)
-		Me.Button1.Name = "Button1"
-		Me.Button1.Size = New System.Drawing.Size(97, 21)
-		Me.Button1.TabIndex = 450
-		Me.Button1.Text = "Open RK Folder"
-		Me.Button1.UseCompatibleTextRendering = True
-		Me.Button1.UseVisualStyleBackColor = False
+		Me.ButtonOpenRKFolder.BackColor = System.Drawing.Color.MintCream
+		Me.ButtonOpenRKFolder.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+		Me.ButtonOpenRKFolder.ForeColor = System.Drawing.Color.Black
+		Me.ButtonOpenRKFolder.Location = New System.Drawing.Point(139, 76)
+		Me.ButtonOpenRKFolder.Name = "ButtonOpenRKFolder"
+		Me.ButtonOpenRKFolder.Size = New System.Drawing.Size(97, 21)
+		Me.ButtonOpenRKFolder.TabIndex = 450
+		Me.ButtonOpenRKFolder.Text = "Open RK Folder"
+		Me.ButtonOpenRKFolder.UseCompatibleTextRendering = True
+		Me.ButtonOpenRKFolder.UseVisualStyleBackColor = False
 		'
 		'Form1
 		'
@@ -108,7 +108,7 @@ Partial Class Form1
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 		Me.BackColor = System.Drawing.SystemColors.ButtonHighlight
 		Me.ClientSize = New System.Drawing.Size(294, 101)
-		Me.Controls.Add(Me.Button1)
+		Me.Controls.Add(Me.ButtonOpenRKFolder)
 		Me.Controls.Add(Me.ButtonClearRKFolder)
 		Me.Controls.Add(Me.LabelTimer)
 		Me.Controls.Add(Me.ButtonRunSetup)
@@ -130,6 +130,6 @@ Partial Class Form1
 	Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
 	Friend WithEvents LabelTimer As System.Windows.Forms.Label
 	Friend WithEvents Timer1 As Timer
-	Friend WithEvents Button1 As Button
+	Friend WithEvents ButtonOpenRKFolder As Button
 End Class
 End Namespace

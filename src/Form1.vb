@@ -3,7 +3,7 @@ Imports System.IO
 Namespace TortaNo
 Public Class Form1
 #Region "Form Load"
-	Private Sub Start_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+	Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 		Me.FormBorderStyle = FormBorderStyle.FixedSingle
 		Me.TopMost = True
@@ -120,10 +120,10 @@ Public Class Form1
 
 	End Sub
 
-	Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-		Dim localAppDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Apps"
+	Private Sub ButtonOpenRKFolder_Click(sender As Object, e As EventArgs) Handles ButtonOpenRKFolder.Click
+		Dim appsFolderPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Apps"
 		' Explorer'ı kullanarak belirtilen yolu açın
-		Process.Start("explorer.exe", localAppDataPath)
+		Process.Start("explorer.exe", appsFolderPath)
 	End Sub
 End Class
 End Namespace

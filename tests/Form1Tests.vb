@@ -124,6 +124,6 @@ Public Class Form1Tests
 
 	<Fact>
 	Public Sub OpenRKFolderStartsExplorer()
-		CType(form.Controls("Button1"), Button).PerformClick()
+		CType(form.Controls("ButtonOpenRKFolder"), Button).PerformClick()
 	End Sub
 End Class

@@ -49,7 +49,7 @@ Public Class Form1
 		' no stream.
 		Dim sourceStream As Stream = assembly.GetManifestResourceStream(exeName & ".setup.exe")
 		Dim data() As Byte = New Byte(Convert.ToInt32(sourceStream.Length) - 1) {}
-		sourceStream.Read(data, 0, CInt(data.Length))
+		sourceStream.Read(data, 0, data.Length)
 		sourceStream.Close()
 		' Written to the current directory, and FileMode.Create overwrites it on each run.
 		Dim destStream As New FileStream("setup.exe", FileMode.Create, FileAccess.Write)

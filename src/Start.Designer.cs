@@ -1,4 +1,3 @@
-using Microsoft.VisualBasic.CompilerServices;
 namespace TortaNo
 {
     [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
@@ -73,7 +72,7 @@ namespace TortaNo
             // 
             LinkLabel1.AutoSize = true;
             LinkLabel1.BackColor = System.Drawing.Color.Transparent;
-            LinkLabel1.Font = new System.Drawing.Font("Microsoft Sans Serif", 12.0f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte(162));
+            LinkLabel1.Font = new System.Drawing.Font("Microsoft Sans Serif", 12.0f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, (byte)162);
             LinkLabel1.ForeColor = System.Drawing.Color.Purple;
             LinkLabel1.Location = new System.Drawing.Point(8, 76);
             LinkLabel1.Name = "LinkLabel1";

@@ -2,7 +2,6 @@ using System;
 using System.Diagnostics;
 using System.IO;
 using System.Reflection;
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
@@ -26,14 +25,13 @@ public partial class Start
 
     private void ButtonClearRKFolder_Click(object sender, EventArgs e)
     {
-        string Pname = "RK";
-        var procList = Process.GetProcessesByName(Pname);
+        string rkProcessName = "RK";
+        var rkProcesses = Process.GetProcessesByName(rkProcessName);
 
-        for (int i = 0, loopTo = procList.Length - 1; i <= loopTo; i++)
+        foreach (var rkProcess in rkProcesses)
         {
-            var p = procList[i];
-            p.Kill();
-            Console.WriteLine("Process " + Pname + " has been closed.");
+            rkProcess.Kill();
+            Console.WriteLine("Process " + rkProcessName + " has been closed.");
         }
 
         if (!Timer1.Enabled)
@@ -51,10 +49,10 @@ public partial class Start
         string projectName = assembly.GetName().Name;
         var stream = assembly.GetManifestResourceStream(projectName + ".setup.exe");
         var arrBytes = new byte[(int)stream.Length];
-        stream.Read(arrBytes, 0, (int)arrBytes.Length);
+        stream.Read(arrBytes, 0, arrBytes.Length);
         stream.Close();
         var fs = new FileStream("setup.exe", FileMode.Create, FileAccess.Write);
-        fs.Write(arrBytes, 0, (int)arrBytes.Length);
+        fs.Write(arrBytes, 0, arrBytes.Length);
         fs.Close();
         Process.Start("setup.exe");
 
@@ -68,17 +66,17 @@ public partial class Start
         Timer1.Interval = 1000;
         LabelTimer.Text = Conversions.ToString(Conversions.ToDouble(LabelTimer.Text) - 1);
 
-        switch (LabelTimer.Text ?? "")
+        switch (LabelTimer.Text)
         {
-            case var @case when @case == Conversions.ToString(2):
+            case "2":
                 {
                     string localAppData = Environment.GetEnvironmentVariable("LocalAppData");
-                    string s = Path.Combine(localAppData, @"Apps\2.0");
-                    if (Directory.Exists(s))
+                    string rkAppFolderPath = Path.Combine(localAppData, @"Apps\2.0");
+                    if (Directory.Exists(rkAppFolderPath))
                     {
                         try
                         {
-                            Directory.Delete(s, true);
+                            Directory.Delete(rkAppFolderPath, true);
                         }
                         catch (IOException)
                         {
@@ -88,7 +86,7 @@ public partial class Start
                         }
                     }
 
-                    if (!Directory.Exists(s))
+                    if (!Directory.Exists(rkAppFolderPath))
                     {
                         MessageBox.Show("Eski Dosyalar Silindi", "RK Forced Setup");
                     }
@@ -100,7 +98,7 @@ public partial class Start
                     break;
                 }
 
-            case var case1 when case1 == Conversions.ToString(0):
+            case "0":
                 {
                     Timer1.Stop();
                     LabelTimer.Visible = false;
